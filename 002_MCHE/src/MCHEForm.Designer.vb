@@ -1,0 +1,50 @@
+Partial Class MCHEForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtBlockedP3P As System.Windows.Forms.TextBox
+    Public WithEvents txtBlockedActiveX As System.Windows.Forms.TextBox
+    Public WithEvents chkScanRegFonts As System.Windows.Forms.CheckBox
+    Public WithEvents chkScanRegAppPaths As System.Windows.Forms.CheckBox
+    Public WithEvents txtBlockedDomains As System.Windows.Forms.TextBox
+    Public WithEvents txtBlockedSpyware As System.Windows.Forms.TextBox
+    Public WithEvents btnStopCheckup As System.Windows.Forms.PictureBox
+    Public WithEvents btnHideAdvanced As System.Windows.Forms.PictureBox
+    Public WithEvents Line3 As System.Windows.Forms.Label
+    Public WithEvents imgPleaseWait As System.Windows.Forms.PictureBox
+    Public WithEvents chkClnTemp As System.Windows.Forms.CheckBox
+    Public WithEvents Line2 As System.Windows.Forms.Label
+    Public WithEvents Line1 As System.Windows.Forms.Label
+    Public WithEvents txtClnTemp As System.Windows.Forms.TextBox
+    Public WithEvents lblTempFiles As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Public WithEvents lblAppPaths As System.Windows.Forms.PictureBox
+    Public WithEvents lblFontKeys As System.Windows.Forms.PictureBox
+    Public WithEvents lblActiveX As System.Windows.Forms.PictureBox
+    Public WithEvents lblUninstallers As System.Windows.Forms.PictureBox
+    Public WithEvents lblCache As System.Windows.Forms.PictureBox
+    Public WithEvents lblPatches As System.Windows.Forms.PictureBox
+    Public WithEvents lblCookies As System.Windows.Forms.PictureBox
+    Public WithEvents lblNumDeleted As System.Windows.Forms.PictureBox
+    Public WithEvents lblRecentFiles As System.Windows.Forms.PictureBox
+    Public WithEvents lblTypedURLs As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareFiles As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareProcesses As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareFolders As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareValues As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareKeys As System.Windows.Forms.PictureBox
+    Public WithEvents lblRecyler As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareProtection As System.Windows.Forms.PictureBox
+    Public WithEvents lblSpywareRemoval As System.Windows.Forms.PictureBox
+    Public WithEvents lblRegistryCleanup As System.Windows.Forms.PictureBox
+    Public WithEvents lblHDCleanup As System.Windows.Forms.PictureBox
+    Public WithEvents lblBlockedDomains As System.Windows.Forms.PictureBox
+    Public WithEvents lblBlockedActiveX As System.Windows.Forms.PictureBox
+    Public WithEvents lblBlockedP3P As System.Windows.Forms.PictureBox
+    Public WithEvents lblBlockedIPs As System.Windows.Forms.PictureBox
+    Public WithEvents lblBlockedSpyware As System.Windows.Forms.PictureBox
+    Public WithEvents btnUpdates As System.Windows.Forms.PictureBox
+    Friend WithEvents barProgress As System.Windows.Forms.ProgressBar
+    Friend WithEvents barProgressMain As System.Windows.Forms.ProgressBar
+    Public WithEvents picInfoBox As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+    Public WithEvents txtBlockedIPs As System.Windows.Forms.TextBox
+End Class
