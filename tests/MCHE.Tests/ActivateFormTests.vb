@@ -3,17 +3,9 @@
 ''' behind the licence check, which must refuse it.
 ''' </summary>
 Public Class ActivateFormTests
-    Implements IDisposable
+    Inherits ProgramTest
 
     Const RegSection As String = "SOFTWARE\Evvovan Innovations\MCHE\2005"
-
-    Public Sub New()
-        ResetRegistry()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseWindows()
-    End Sub
 
     ''' <summary>
     ''' The window as the main window opens it; its question about a CD is answered.

@@ -2,19 +2,11 @@
 ''' The main window's jobs, each through the handlers the form joins to its controls.
 ''' </summary>
 Public Class MainWindowTests
-    Implements IDisposable
+    Inherits ProgramTest
 
     Const RegSection As String = "SOFTWARE\Evvovan Innovations\MCHE\2005"
     Const AppPaths As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths"
     Const Trial As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\MyComputer\EHCM"
-
-    Public Sub New()
-        ResetRegistry()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseWindows()
-    End Sub
 
     <Fact>
     Public Sub StartShowsTheDefaultOptionsAndTheSystem()

@@ -2,18 +2,10 @@
 ''' The rules the jobs rest on that no job test takes.
 ''' </summary>
 Public Class RuleTests
-    Implements IDisposable
+    Inherits ProgramTest
 
     Const Trial As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\MyComputer\EHCM"
     Const TrialCopy As String = "SOFTWARE\Classes\CLSID\JJM"
-
-    Public Sub New()
-        ResetRegistry()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseWindows()
-    End Sub
 
     <Fact>
     Public Sub GetPathReadsTheFoldersWindowsKeepsAndIsEmptyWithoutThem()

@@ -49,19 +49,21 @@ Module TestSupport
     ''' Returns "type: caption" of each, in the order they were closed.
     ''' </summary>
     Function AnswerDialogs(ByVal Action As Action) As List(Of String)
-        Dim Seen As New List(Of String)
+        Dim Closed As New List(Of Form)
         Dim Before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
         Using Driver As New Timer With {.Interval = 300}
             AddHandler Driver.Tick, Sub()
                                         Dim Newest As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(Open) Open.Visible AndAlso Open.Modal AndAlso Not Before.Contains(Open))
                                         If Newest Is Nothing Then Return
-                                        Seen.Add(Newest.GetType().Name & ": " & Newest.Text)
+                                        Closed.Add(Newest)
                                         Newest.Close()
                                     End Sub
             Driver.Start()
             Action()
         End Using
-        Return Seen
+        ' A dialog that is closed is only hidden; disposed now, it is not left to a finalizer.
+        AnswerDialogs = Closed.Select(Function(Dialog) Dialog.GetType().Name & ": " & Dialog.Text).ToList()
+        Closed.ForEach(Sub(Dialog) Dialog.Dispose())
     End Function
 
     ''' <summary>
@@ -89,3 +91,20 @@ Module TestSupport
     End Function
 
 End Module
+
+''' <summary>
+''' A test of the program: it starts from a registry the program never saw and closes the windows
+''' it opened.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Public Sub New()
+        ResetRegistry()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseWindows()
+    End Sub
+
+End Class

@@ -3,19 +3,11 @@
 ''' port 21, serving the folder MCHE_FTP_ROOT.
 ''' </summary>
 Public Class UpdateTests
-    Implements IDisposable
+    Inherits ProgramTest
 
     Const UpdatesPath As String = "/usr/www/docs/updates.example/updates/"
     ReadOnly Program As String = AppDomain.CurrentDomain.BaseDirectory
     ReadOnly Server As String = Environment.GetEnvironmentVariable("MCHE_FTP_ROOT") & UpdatesPath
-
-    Public Sub New()
-        ResetRegistry()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseWindows()
-    End Sub
 
     <Fact>
     Public Sub GetUpdatesBringsNewAndChangedFilesAndSkipsTheRest()
