@@ -224,6 +224,9 @@ Partial Friend Class MCHEForm
 	''' instead.
 	''' </summary>
 	Private Sub btnRunMC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRunMC.Click
+		' Mono leaves the mouse captured by the clicked PictureBox while this handler runs the
+		' checkup, which would take the Stop click (and any other) for itself.
+		btnRunMC.Capture = False
 		If Not CheckLicense() Then
 			If Not CheckUsage() Then
 				MsgBox("You have used your 3 free scans.  Please activate MCHE to run more checkups.", , "Activation required")

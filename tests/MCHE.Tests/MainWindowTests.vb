@@ -82,13 +82,21 @@ Public Class MainWindowTests
             Registry.LocalMachine.CreateSubKey(AppPaths & "\" & Name).SetValue("", "/nowhere/" & Name)
         Next
         Dim Window As MCHEForm = StartMainWindow()
-        AddHandler Window.txtStatus3.TextChanged, Sub() Click(Window.btnStopCheckup)
+        ' Real clicks, as Mono routes them to the control that holds the mouse. Stop, shown where
+        ' Run was, is clicked at another point, so the two clicks are not one double click.
+        Dim StopClicked As Boolean
+        AddHandler Window.txtStatus3.TextChanged, Sub()
+                                                      If StopClicked Then Return
+                                                      StopClicked = True
+                                                      MouseClick(Window.btnStopCheckup, 0.25)
+                                                  End Sub
 
-        Click(Window.btnRunMC)
+        MouseClick(Window.btnRunMC, 0.5)
 
+        Assert.True(WaitFor(Function() Log().Contains("Checkup ended")))
         Assert.Equal(2, Registry.LocalMachine.OpenSubKey(AppPaths).SubKeyCount)
         Assert.DoesNotContain("-Clearing Temporary Internet Files Folder", Log())
-        Assert.Contains("Checkup ended", Log())
+        Assert.Equal(1, Registry.LocalMachine.OpenSubKey(Trial).GetValue("NOS"))
     End Sub
 
     <Fact>

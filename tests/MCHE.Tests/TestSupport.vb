@@ -45,6 +45,14 @@ Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' A real click of the mouse through X (xdotool), at Across of Target's width, half way down.
+    ''' </summary>
+    Sub MouseClick(ByVal Target As Control, ByVal Across As Double)
+        Dim At As Drawing.Point = Target.PointToScreen(New Drawing.Point(CInt(Target.Width * Across), Target.Height \ 2))
+        Process.Start("xdotool", "mousemove " & At.X & " " & At.Y & " click 1").WaitForExit()
+    End Sub
+
+    ''' <summary>
     ''' Runs Action and closes each dialog it opens, newest first, as a user dismisses them.
     ''' Returns "type: caption" of each, in the order they were closed.
     ''' </summary>
