@@ -86,7 +86,7 @@ Module RegistryHelpers
                 Call DeleteRegistryKey(hKey, KeyName)
             End If
 
-            If CheckRegistryKey(hKey, KeyName) Then
+            If Not CheckRegistryKey(hKey, KeyName) Then
                 Return (True)
             Else
                 Return (False)
@@ -129,7 +129,7 @@ Module RegistryHelpers
                 End If
             End If
 
-            If CheckRegistryKey(hKey, KeyName) Then
+            If Not CheckRegistryKey(hKey, KeyName) Then
                 Return (True)
             Else
                 Return (False)
@@ -179,6 +179,8 @@ Module RegistryHelpers
         Catch ex As System.Exception
             ShowException(ex.Message, "rf.DeleteRegistryKey")
             DeleteRegistryValue = False
+        Finally
+            If Not SubKey Is Nothing Then SubKey.Close()
         End Try
     End Function
 
@@ -339,7 +341,7 @@ Module RegistryHelpers
         Dim SubKey As RegistryKey
 
         ' Reading has a side effect: a missing key is created first, so the OpenSubKey below finds
-        ' it. After this, an absent value comes back as Nothing.
+        ' it. After this, an absent value comes back as DefaultValue.
         If Not CheckRegistryKey(hKey, KeyName) Then CreateRegistryKey(hKey, KeyName)
 
         Dim ReturnValue As Object
@@ -362,7 +364,7 @@ Module RegistryHelpers
         End Select
 
         If SubKey.GetValue(ValueName) Is Nothing Then
-            ReturnValue = Nothing
+            ReturnValue = DefaultValue
         Else
             ReturnValue = SubKey.GetValue(ValueName)
         End If

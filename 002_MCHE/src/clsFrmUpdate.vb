@@ -66,6 +66,7 @@ Friend Class clsFrmUpdate
 
         Dim FileName As String, FTPFilePath As String
         Dim SizeDesc As String
+        Dim FileReader As IO.StreamReader
         Dim MCHENewSize As Integer = 0
 
         Dim MCHEUpdateAvail As Boolean = False
@@ -76,6 +77,7 @@ Friend Class clsFrmUpdate
 
 
             btnFTPClose.Enabled = False
+            KeepUpdating = True
 
 
             Dim FTPServer As New clsFTP(FTPDomain, UpdatesPath, FTPUserName, FTPPass, 21)
@@ -93,7 +95,7 @@ Friend Class clsFrmUpdate
 
                 FTPServer.DownloadFile("updateinfo.txt", SetCtrl.Get_App_Path() & "updateinfo.txt")
                 If IO.File.Exists(SetCtrl.Get_App_Path() & "updateinfo.txt") Then
-                    Dim FileReader As New IO.StreamReader(SetCtrl.Get_App_Path() & "updateinfo.txt")
+                    FileReader = New IO.StreamReader(SetCtrl.Get_App_Path() & "updateinfo.txt")
                     ftp.SendInfoFile()
                     LogFileIO.UpdateLog(UpdateFTPStatus("Processing Update List."))
                     Dim FileLen_Renamed As IO.FileInfo
@@ -113,6 +115,7 @@ Friend Class clsFrmUpdate
                                 LogFileIO.UpdateLog(UpdateFTPStatus("File name " & FileName & " is outside the program folder.  Skipping file"))
                             Else
 
+                                MCHEUpdateAvail = False
                                 'check to see if it's mche.exe.  If it is, file is a different path.
                                 If LCase(FileName) = "mche.exe" Then
                                     LocalFilePath = SetCtrl.Get_App_Path() & "mche.new" 'rename exe for download.
@@ -165,7 +168,7 @@ Friend Class clsFrmUpdate
                                         LogFileIO.UpdateLog(UpdateFTPStatus("New File: " & LocalFilePath & " recieved successfully!"))
                                     End If
                                 End If
-                                If Not MCHEUpdateAvail Then 'mche.exe not handled yet.
+                                If Not MCHEUpdateAvail Then 'neither mche.exe, checked after the list, nor up to date.
                                     If Not System.IO.File.Exists(LocalFilePath) Then 'file failed to download.
                                         If System.IO.File.Exists(LocalFilePath & ".bak") Then
                                             LogFileIO.UpdateLog(UpdateFTPStatus(LocalFilePath & " failed to download.  Restoring backup of old file."))
@@ -203,7 +206,10 @@ Friend Class clsFrmUpdate
                 End If
             End If
         Catch ex As Exception
-            'bury
+            If Not FileReader Is Nothing Then FileReader.Close()
+            LogFileIO.UpdateLog(UpdateFTPStatus("Update failed: " & ex.Message))
+            StopUpdating()
+            Exit Function
         End Try
         StopUpdating()
         Me.Refresh()

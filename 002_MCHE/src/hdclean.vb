@@ -128,6 +128,8 @@ Module hdclean
 			
 			For Each actFolder In Directory.GetDirectories(thisFolder)
 				ClearFolder = ClearFolder(actFolder) + ClearFolder
+				' Back out of actFolder, where the call above left the working directory, so it can be deleted.
+				Directory.SetCurrentDirectory(thisFolder)
 				If DeleteFolder(actFolder) = True Then
 					ClearFolder = ClearFolder + 1
 				End If
@@ -166,11 +168,12 @@ Module hdclean
 			FactoredItemProgress = 100 / FolderCount
 			For Each actFolder In Directory.GetDirectories(thisFolder)
 				myFolder = New DirectoryInfo(actFolder)
-				FileCount = UBound(myFolder.GetFiles)
+				FileCount = UBound(myFolder.GetFiles) + 1
 				If FileCount <> 0 Then
 					CurFolder = FactoredItemProgress / FileCount
 					For Each actFile In Directory.GetFiles(actFolder)
 						Application.DoEvents()
+						If Not setctrl.Keepgoing Then Exit Function
 						CurFile = CurFile + CurFolder
 						Call UpdateStatus3("Deleting: " & actFile)
 						If DeleteFile(actFile) = True Then
@@ -202,7 +205,7 @@ Module hdclean
 		Dim FileCount As Short
 		Dim CurFile As Double
 		Try
-			FileCount = UBound(Directory.GetFiles(thisFolder))
+			FileCount = UBound(Directory.GetFiles(thisFolder)) + 1
 			CurFile = 0
 			' Only top-level files are deleted; subfolders are left.
 			For Each actFile In Directory.GetFiles(thisFolder)
@@ -315,13 +318,13 @@ Module hdclean
 				Call MCHELog(UpdateStatus("-Emptying Recycle Bin.", True))
 				' The recycle folder names are checked only on drive C:.
 				If Directory.Exists("C:\RECYCLER") Then
-					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = ClearFolder("C:\RECYCLER")
+					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = CStr(CDbl(MCHEForm.DefInstance.ctEmptyRecycleBin.Text) + ClearFolder("C:\RECYCLER"))
 				End If
 				If Directory.Exists("C:\RECYCLED") Then
-					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = ClearFolder("C:\RECYCLED")
+					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = CStr(CDbl(MCHEForm.DefInstance.ctEmptyRecycleBin.Text) + ClearFolder("C:\RECYCLED"))
 				End If
 				If Directory.Exists("C:\RECYCLE") Then
-					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = ClearFolder("C:\RECYCLE")
+					MCHEForm.DefInstance.ctEmptyRecycleBin.Text = CStr(CDbl(MCHEForm.DefInstance.ctEmptyRecycleBin.Text) + ClearFolder("C:\RECYCLE"))
 				End If
 			End If
 			Call System.Windows.Forms.Application.DoEvents()
@@ -460,6 +463,8 @@ Module hdclean
 			PathVar = PathVar.Replace(";;", ";").TrimEnd(CChar(";"))
 			Paths = PathVar.Split(CChar(";"))
 			For i = 0 To UBound(Paths)
+				' Upper-cased as DoesFileExist does, so "%SystemRoot%" as Windows stores it matches too.
+				Paths(i) = Paths(i).ToUpper
 				Paths(i) = Paths(i).Replace("%SYSTEMROOT%", GetPath("WinRoot"))
 				Paths(i) = Paths(i).Replace("%PROGRAMFILES%", GetPath("ProgFilesPath"))
 				Paths(i) = Paths(i).Replace("%COMMONPROGRAMFILES%", GetPath("CommonFilesPath"))

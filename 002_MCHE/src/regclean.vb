@@ -180,6 +180,7 @@ ExitScan:
 		' Clear invalid uninstall entries
 		RegistryKeyList1 = RegistryHelpers.EnumRegistryKeys(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall")
 		numSubKeys = RegistryKeyList1.Count
+		objitems = sysinfo.GetPath("WinRoot")
 		If numSubKeys > 0 Then
 			SoFar = 0
 			logfileIO.MCHELog(formctrl.UpdateStatus("-" & "Scanning " & CStr(numSubKeys) & " registry keys for improperly removed programs", True))
@@ -330,7 +331,9 @@ ExitScan:
 		If numVals > 0 Then
 			logfileIO.MCHELog(formctrl.UpdateStatus("-" & "Deleting " & CStr(numVals) & " URLs from your Internet Explorer URL history", True))
 			' This loop has no DoEvents or Keepgoing check, so it runs to the end once started.
+			SoFar = 0
 			For	Each keyIndex In RegistryValueList1
+				SoFar = SoFar + 1
 				formctrl.UpdProgBar(SoFar, numVals, "Clearing URLS: ")
 				' An empty name is the default value, which is not deleted.
 				If Not keyIndex = "" Then
@@ -357,6 +360,7 @@ ExitScan:
 		' top key lists at least two values.
 		If numVals > 0 Then
 			logfileIO.MCHELog(formctrl.UpdateStatus("-" & "Deleting " & CStr(numVals) & " general recent document history records", True))
+			SoFar = 0
 			For	Each subKey In RegistryValueList1
 				SoFar = SoFar + 1
 				System.Windows.Forms.Application.DoEvents()

@@ -49,6 +49,16 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub RegistryHelpersAnswerWhatTheyDid()
+        Registry.CurrentUser.CreateSubKey("Software\Tree\Leaf")
+        Registry.CurrentUser.CreateSubKey("Software\Spyware\Leaf")
+
+        Assert.True(RegistryHelpers.DeleteRegistryKeys(RegistryHelpers.HKCU, "Software\Tree"))
+        Assert.True(RegistryHelpers.DeleteSpywareKeys(RegistryHelpers.HKCU, "Software\Spyware"))
+        Assert.Equal("none", RegistryHelpers.GetRegistryValue(RegistryHelpers.HKCU, "Software\Tree", "Missing", "none"))
+    End Sub
+
+    <Fact>
     Public Sub IsFileExcludedKeepsTheFilesWindowsNeeds()
         Assert.True(hdclean.IsFileExcluded("/c/Desktop.ini"))
         Assert.True(hdclean.IsFileExcluded("/c/VB1234.tmp"))

@@ -11,13 +11,14 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub GetUpdatesBringsNewAndChangedFilesAndSkipsTheRest()
-        Dim Local As String() = {"new.txt", "changed.txt", "changed.txt.bak", "missing.txt", "badsize.txt", "UpdateLog.txt"}
+        Dim Local As String() = {"new.txt", "changed.txt", "changed.txt.bak", "same.txt", "missing.txt", "badsize.txt", "mche.new", "UpdateLog.txt"}
         File.WriteAllText(Server & "new.txt", "new file")
         File.WriteAllText(Server & "changed.txt", "changed file")
         File.WriteAllText(Program & "changed.txt", "old")
+        File.WriteAllText(Program & "same.txt", "same")
         File.WriteAllText(Program & "missing.txt", "kept")
         File.WriteAllText(Program & "badsize.txt", "kept")
-        File.WriteAllText(Server & "updateinfo.txt", String.Join(vbLf, "new.txt", "8", "changed.txt", "12", "missing.txt", "99", "../outside.txt", "5", "badsize.txt", "abc", ""))
+        File.WriteAllText(Server & "updateinfo.txt", String.Join(vbLf, "new.txt", "8", "changed.txt", "12", "same.txt", "4", "missing.txt", "99", "../outside.txt", "5", "badsize.txt", "abc", ""))
         File.Delete(Server & "None.txt")
         Try
             Click(StartMainWindow().btnUpdates)
@@ -33,7 +34,17 @@ Public Class UpdateTests
             Assert.False(File.Exists(Program & "updateinfo.txt"))
             Assert.StartsWith("&ver=", File.ReadAllText(Server & "None.txt"))
             Assert.Contains("Update process complete.", clsFrmUpdate.DefInstance.ftpStatus.Text)
+
+            ' Again on the same window: a new mche.exe arrives, and the updater that should take it
+            ' over, absent from the tests' folder, is reported as a failure.
+            File.WriteAllText(Server & "mche.exe", "new program")
+            File.WriteAllText(Server & "updateinfo.txt", String.Join(vbLf, "mche.exe", "11", ""))
+            Click(clsFrmUpdate.DefInstance.btnGetUpdates)
+
+            Assert.Equal("new program", File.ReadAllText(Program & "mche.new"))
+            Assert.StartsWith("Update failed: ", clsFrmUpdate.DefInstance.ftpStatus.Text)
         Finally
+            File.Delete(Server & "mche.exe")
             For Each Name As String In Local
                 File.Delete(Program & Name)
             Next
