@@ -87,18 +87,18 @@ Friend Class clsFrmUpdate
                 Application.DoEvents()
                 Me.Refresh()
 
-                LogFileIO.UpdateLog(UpdateFTPStatus("Getting Update List."))
+                logfileIO.UpdateLog(UpdateFTPStatus("Getting Update List."))
                 'check to see if update file exists.  If it does, delete it.  Start with a clean slate.
-                If IO.File.Exists(SetCtrl.Get_App_Path() & "updateinfo.txt") Then
-                    IO.File.Delete(SetCtrl.Get_App_Path() & "updateinfo.txt")
+                If IO.File.Exists(setctrl.Get_App_Path() & "updateinfo.txt") Then
+                    IO.File.Delete(setctrl.Get_App_Path() & "updateinfo.txt")
                 End If
 
-                FTPServer.DownloadFile("updateinfo.txt", SetCtrl.Get_App_Path() & "updateinfo.txt")
-                If IO.File.Exists(SetCtrl.Get_App_Path() & "updateinfo.txt") Then
-                    FileReader = New IO.StreamReader(SetCtrl.Get_App_Path() & "updateinfo.txt")
+                FTPServer.DownloadFile("updateinfo.txt", setctrl.Get_App_Path() & "updateinfo.txt")
+                If IO.File.Exists(setctrl.Get_App_Path() & "updateinfo.txt") Then
+                    FileReader = New IO.StreamReader(setctrl.Get_App_Path() & "updateinfo.txt")
                     ftp.SendInfoFile()
-                    LogFileIO.UpdateLog(UpdateFTPStatus("Processing Update List."))
-                    Dim FileLen_Renamed As IO.FileInfo
+                    logfileIO.UpdateLog(UpdateFTPStatus("Processing Update List."))
+                    Dim LocalFileInfo As IO.FileInfo
                     Dim LocalFilePath As String, FTPPath As String
 
                     Do
@@ -112,13 +112,13 @@ Friend Class clsFrmUpdate
                             If (FileName Is Nothing) Or (FileName = "") Or (SizeDesc Is Nothing) Or (SizeDesc = "") Then
                                 'blank or null line.  Ignore
                             ElseIf Not IsInsideAppPath(FileName) Then
-                                LogFileIO.UpdateLog(UpdateFTPStatus("File name " & FileName & " is outside the program folder.  Skipping file"))
+                                logfileIO.UpdateLog(UpdateFTPStatus("File name " & FileName & " is outside the program folder.  Skipping file"))
                             Else
 
                                 MCHEUpdateAvail = False
                                 'check to see if it's mche.exe.  If it is, file is a different path.
                                 If LCase(FileName) = "mche.exe" Then
-                                    LocalFilePath = SetCtrl.Get_App_Path() & "mche.new" 'rename exe for download.
+                                    LocalFilePath = setctrl.Get_App_Path() & "mche.new" 'rename exe for download.
                                     FTPPath = UpdatesPath & "mche.exe"
                                     MCHEUpdateAvail = True
                                     If IsNumeric(SizeDesc) Then
@@ -128,17 +128,17 @@ Friend Class clsFrmUpdate
                                     End If
 
                                 Else 'if not, treat it like a descriptor file with full path
-                                    LocalFilePath = SetCtrl.Get_App_Path() & FileName
+                                    LocalFilePath = setctrl.Get_App_Path() & FileName
                                     FTPPath = UpdatesPath & ftp.StringReplaceChars(FileName, "\", "/")
                                 End If
 
                                 'see if file exists
-                                If System.IO.File.Exists(SetCtrl.Get_App_Path() & FileName) = True Then
+                                If System.IO.File.Exists(setctrl.Get_App_Path() & FileName) = True Then
                                     'if so, check its size.
-                                    FileLen_Renamed = New IO.FileInfo(SetCtrl.Get_App_Path() & FileName)
+                                    LocalFileInfo = New IO.FileInfo(setctrl.Get_App_Path() & FileName)
                                     If IsNumeric(SizeDesc) Then
-                                        If FileLen_Renamed.Length <> CInt(SizeDesc) Then
-                                            LogFileIO.UpdateLog(UpdateFTPStatus("Getting updated " & FileName & " file."))
+                                        If LocalFileInfo.Length <> CInt(SizeDesc) Then
+                                            logfileIO.UpdateLog(UpdateFTPStatus("Getting updated " & FileName & " file."))
                                             'if not, delete local file and download again.
                                             If System.IO.File.Exists(LocalFilePath) Then
                                                 System.IO.File.Copy(LocalFilePath, LocalFilePath & ".bak", True) 'make a backup in case something bad happens
@@ -147,35 +147,35 @@ Friend Class clsFrmUpdate
                                             If ContinueUpdating() Then
                                                 FTPServer.DownloadFile(FTPPath, LocalFilePath) 'get update
                                                 If System.IO.File.Exists(LocalFilePath) Then
-                                                    LogFileIO.UpdateLog(UpdateFTPStatus("Updated " & LocalFilePath & " recieved successfully!"))
+                                                    logfileIO.UpdateLog(UpdateFTPStatus("Updated " & LocalFilePath & " recieved successfully!"))
                                                 End If
                                             End If
                                         Else
-                                            LogFileIO.UpdateLog(LocalFilePath & " is up to date.")
+                                            logfileIO.UpdateLog(LocalFilePath & " is up to date.")
                                             MCHEUpdateAvail = True
                                         End If
                                     Else
-                                        LogFileIO.UpdateLog(UpdateFTPStatus("File Size Descriptor not numeric.  Skipping file"))
+                                        logfileIO.UpdateLog(UpdateFTPStatus("File Size Descriptor not numeric.  Skipping file"))
                                     End If
                                     'file not present.  (deleted or new file)
                                     'get update from server.
                                 Else
-                                    LocalFilePath = SetCtrl.Get_App_Path() & FileName
+                                    LocalFilePath = setctrl.Get_App_Path() & FileName
                                     FTPPath = UpdatesPath & ftp.StringReplaceChars(FileName, "\", "/")
-                                    LogFileIO.UpdateLog(UpdateFTPStatus("Getting new file: " & FileName))
+                                    logfileIO.UpdateLog(UpdateFTPStatus("Getting new file: " & FileName))
                                     FTPServer.DownloadFile(FTPPath, LocalFilePath)
                                     If System.IO.File.Exists(LocalFilePath) Then
-                                        LogFileIO.UpdateLog(UpdateFTPStatus("New File: " & LocalFilePath & " recieved successfully!"))
+                                        logfileIO.UpdateLog(UpdateFTPStatus("New File: " & LocalFilePath & " recieved successfully!"))
                                     End If
                                 End If
                                 If Not MCHEUpdateAvail Then 'neither mche.exe, checked after the list, nor up to date.
                                     If Not System.IO.File.Exists(LocalFilePath) Then 'file failed to download.
                                         If System.IO.File.Exists(LocalFilePath & ".bak") Then
-                                            LogFileIO.UpdateLog(UpdateFTPStatus(LocalFilePath & " failed to download.  Restoring backup of old file."))
+                                            logfileIO.UpdateLog(UpdateFTPStatus(LocalFilePath & " failed to download.  Restoring backup of old file."))
                                             System.IO.File.Copy(LocalFilePath & ".bak", LocalFilePath, True)
                                             System.IO.File.Delete(LocalFilePath & ".bak")
                                         Else
-                                            LogFileIO.UpdateLog(UpdateFTPStatus("File " & LocalFilePath & " failed to download!"))
+                                            logfileIO.UpdateLog(UpdateFTPStatus("File " & LocalFilePath & " failed to download!"))
                                         End If
                                     End If
                                 End If
@@ -185,19 +185,19 @@ Friend Class clsFrmUpdate
                     Application.DoEvents() : Me.Refresh()
                     FileReader.Close()
                     FileReader = Nothing
-                    IO.File.Delete(SetCtrl.Get_App_Path() & "updateinfo.txt")
-                    If IO.File.Exists(SetCtrl.Get_App_Path() & "mche.new") Then 'mche.exe was downloaded.
-                        FileLen_Renamed = New IO.FileInfo(SetCtrl.Get_App_Path() & "mche.new")
-                        If FileLen_Renamed.Length = MCHENewSize Then 'New mche is the correct size
-                            Shell(SetCtrl.Get_App_Path() & "MCHEUpdate.exe") ' Start updater app
+                    IO.File.Delete(setctrl.Get_App_Path() & "updateinfo.txt")
+                    If IO.File.Exists(setctrl.Get_App_Path() & "mche.new") Then 'mche.exe was downloaded.
+                        LocalFileInfo = New IO.FileInfo(setctrl.Get_App_Path() & "mche.new")
+                        If LocalFileInfo.Length = MCHENewSize Then 'New mche is the correct size
+                            Shell(setctrl.Get_App_Path() & "MCHEUpdate.exe") ' Start updater app
                             ExitProcess(99)
                         Else
-                            IO.File.Delete(SetCtrl.Get_App_Path() & "mche.new") 'mche.exe is not correct size.  The download is incomplete.  Delete it and try again later.
+                            IO.File.Delete(setctrl.Get_App_Path() & "mche.new") 'mche.exe is not correct size.  The download is incomplete.  Delete it and try again later.
                         End If
                     End If
                 Else
                     Application.DoEvents() : Me.Refresh()
-                    LogFileIO.UpdateLog(UpdateFTPStatus("Failed to get update info file.  Can't continue with updates.  Please try again later."))
+                    logfileIO.UpdateLog(UpdateFTPStatus("Failed to get update info file.  Can't continue with updates.  Please try again later."))
                 End If
             Else
                 If MsgBox("You must be online to download updates." & vbNewLine & vbNewLine & "Please click 'OK' when you have connected to the internet.", MsgBoxStyle.OKCancel, "Connection required.") = MsgBoxResult.OK Then
@@ -207,13 +207,13 @@ Friend Class clsFrmUpdate
             End If
         Catch ex As Exception
             If Not FileReader Is Nothing Then FileReader.Close()
-            LogFileIO.UpdateLog(UpdateFTPStatus("Update failed: " & ex.Message))
+            logfileIO.UpdateLog(UpdateFTPStatus("Update failed: " & ex.Message))
             StopUpdating()
             Exit Function
         End Try
         StopUpdating()
         Me.Refresh()
-        LogFileIO.UpdateLog(UpdateFTPStatus("Update process complete."))
+        logfileIO.UpdateLog(UpdateFTPStatus("Update process complete."))
         Application.DoEvents() : Me.Refresh()
     End Function
 
@@ -235,7 +235,7 @@ Friend Class clsFrmUpdate
 
     Private Function IsInsideAppPath(ByVal RelativeName As String) As Boolean
         Try
-            Dim BasePath As String = SetCtrl.Get_App_Path()
+            Dim BasePath As String = setctrl.Get_App_Path()
             Dim BaseFull As String = IO.Path.GetFullPath(If(String.IsNullOrEmpty(BasePath), ".", BasePath))
             If Not BaseFull.EndsWith(IO.Path.DirectorySeparatorChar.ToString()) Then BaseFull &= IO.Path.DirectorySeparatorChar
             Dim TargetFull As String = IO.Path.GetFullPath(BasePath & RelativeName)

@@ -147,7 +147,7 @@ Module hdclean
 		Dim actFile As String
 		Dim FileCount As Short
 		Dim FolderCount As Short
-		Dim CurFolder As Double
+		Dim ProgressPerFile As Double
 		Dim FactoredItemProgress As Double
 		Dim CurFile As Double
 		
@@ -156,7 +156,7 @@ Module hdclean
 			thisFolder = thisFolder & "\CONTENT.IE5"
 			Directory.SetCurrentDirectory(thisFolder)
 			CurFile = 0
-			CurFolder = 0
+			ProgressPerFile = 0
 			Call UpdProgBar(0, 100, "Clearing Browser Cache Folder: ")
 			UpdMainProgBar("HDClean", "TempINet", 0, 100)
 			For Each actFolder In Directory.GetDirectories(thisFolder)
@@ -170,11 +170,11 @@ Module hdclean
 				myFolder = New DirectoryInfo(actFolder)
 				FileCount = UBound(myFolder.GetFiles) + 1
 				If FileCount <> 0 Then
-					CurFolder = FactoredItemProgress / FileCount
+					ProgressPerFile = FactoredItemProgress / FileCount
 					For Each actFile In Directory.GetFiles(actFolder)
 						Application.DoEvents()
 						If Not setctrl.Keepgoing Then Exit Function
-						CurFile = CurFile + CurFolder
+						CurFile = CurFile + ProgressPerFile
 						Call UpdateStatus3("Deleting: " & actFile)
 						If DeleteFile(actFile) = True Then
 							MCHEForm.DefInstance.txtTempINet.Text = VB6.Format(CDbl(MCHEForm.DefInstance.txtTempINet.Text) + 1, "###,##0")
@@ -271,7 +271,7 @@ Module hdclean
 	Public Function ScanHardDrive()
 		Dim strDrive As String
 		Dim strDrives() As String
-		Dim objWMIService As System.Management.ManagementObject
+		Dim objDisk As System.Management.ManagementObject
 		Dim drvtype As String
 		
 		Try
@@ -343,9 +343,9 @@ Module hdclean
 					' GetLogicalDrives returns names like "C:\", while the WMI deviceid key is
 					' "C:".
 					strDrive = Replace(strDrive, "\", "")
-					objWMIService = New System.Management.ManagementObject("win32_logicaldisk.deviceid=""" & strDrive & """")
-					objWMIService.Get()
-					drvtype = objWMIService("DriveType").ToString()
+					objDisk = New System.Management.ManagementObject("win32_logicaldisk.deviceid=""" & strDrive & """")
+					objDisk.Get()
+					drvtype = objDisk("DriveType").ToString()
 					' DriveType 3 is a local disk in Win32_LogicalDisk, so removable, network and
 					' optical drives are skipped.
 					If CStr(drvtype) = "3" Then
@@ -568,7 +568,7 @@ Module hdclean
 	Public Function GetHDInfo() As Boolean
 		Dim strDrive As String
 		Dim strDrives() As String
-		Dim objWMIService As System.Management.ManagementObject
+		Dim objDisk As System.Management.ManagementObject
 		Dim drvtype As String
 		Dim FreeSpace As Double
 		Dim TotalSpace As Double
@@ -582,14 +582,14 @@ Module hdclean
 			' Only scan hard drives.
 			For Each strDrive In strDrives
 				strDrive = Replace(strDrive, "\", "")
-				objWMIService = New System.Management.ManagementObject("win32_logicaldisk.deviceid=""" & strDrive & """")
-				objWMIService.Get()
-				drvtype = objWMIService("DriveType").ToString()
+				objDisk = New System.Management.ManagementObject("win32_logicaldisk.deviceid=""" & strDrive & """")
+				objDisk.Get()
+				drvtype = objDisk("DriveType").ToString()
 				If CDbl(drvtype) = 3 Then
 					' Sizes are summed in bytes over all local disks and then shown in MB. Percent
 					' free is the combined free space over the combined total.
-					TotalSpace = TotalSpace + Convert.ToDouble(objWMIService("Size"))
-					FreeSpace = FreeSpace + Convert.ToDouble(objWMIService("FreeSpace"))
+					TotalSpace = TotalSpace + Convert.ToDouble(objDisk("Size"))
+					FreeSpace = FreeSpace + Convert.ToDouble(objDisk("FreeSpace"))
 				End If
 			Next strDrive
 			

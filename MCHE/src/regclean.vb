@@ -107,19 +107,19 @@ ExitScan:
 		Dim valIndex As Object
 		Dim descriptor As Object
 		Dim sFile As String
-		Dim fontsrub_Renamed As Boolean = True
+		Dim UseNTFontsKey As Boolean = True
 		
 		numSubValues = 0
 		
 		' Values above WINDOWSME (WINDOWS2K, WINDOWSXP) use the Windows NT fonts key, the rest use
-		' the Windows key. fontsrub_Renamed remembers the branch so reads and deletes target the
+		' the Windows key. UseNTFontsKey remembers the branch so reads and deletes target the
 		' same key.
 		If sysinfo.GetWindowsInfo > WINDOWSME Then
 			RegistryValueList1 = RegistryHelpers.EnumRegistryValues(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Fonts")
-			fontsrub_Renamed = True
+			UseNTFontsKey = True
 		Else
 			RegistryValueList1 = RegistryHelpers.EnumRegistryValues(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Fonts")
-			fontsrub_Renamed = False
+			UseNTFontsKey = False
 		End If
 		
 		numSubValues = RegistryValueList1.Count
@@ -135,7 +135,7 @@ ExitScan:
 					GoTo ExitScan
 				End If
 				
-				If fontsrub_Renamed Then
+				If UseNTFontsKey Then
 					descriptor = RegistryHelpers.GetRegistryValue(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Fonts", CStr(valIndex), Nothing)
 				Else
 					descriptor = RegistryHelpers.GetRegistryValue(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Fonts", CStr(valIndex), Nothing)
@@ -150,7 +150,7 @@ ExitScan:
 					logfileIO.MCHELog(formctrl.UpdateStatus("--" & sysinfo.GetPath("Fonts") & "\" & descriptor & " doesn't exist, deleting registry value.", True))
 					MCHEForm.DefInstance.ctDeletedFontEntries.Text = VB6.Format(CDbl(MCHEForm.DefInstance.ctDeletedFontEntries.Text) + 1, "###,##0")
 					MCHEForm.DefInstance.ctDeletedFontEntries.Refresh()
-					If fontsrub_Renamed Then
+					If UseNTFontsKey Then
 						RegistryHelpers.DeleteRegistryValue(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Fonts\", CStr(valIndex))
 					Else
 						RegistryHelpers.DeleteRegistryValue(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Fonts\", CStr(valIndex))
@@ -175,12 +175,12 @@ ExitScan:
 		Dim numSubKeys As Integer
 		Dim keyindex As Object
 		Dim purgethis As String
-		Dim objitems As Object
+		Dim WinRoot As Object
 		
 		' Clear invalid uninstall entries
 		RegistryKeyList1 = RegistryHelpers.EnumRegistryKeys(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall")
 		numSubKeys = RegistryKeyList1.Count
-		objitems = sysinfo.GetPath("WinRoot")
+		WinRoot = sysinfo.GetPath("WinRoot")
 		If numSubKeys > 0 Then
 			SoFar = 0
 			logfileIO.MCHELog(formctrl.UpdateStatus("-" & "Scanning " & CStr(numSubKeys) & " registry keys for improperly removed programs", True))
@@ -215,7 +215,7 @@ ExitScan:
 				If Len(descriptor) = 0 Then
 					rval = False
 				End If
-				If (Left(descriptor, Len(sysinfo.GetPath("WinRoot")) + 13) = objitems & "\$NtUninstall") Then
+				If (Left(descriptor, Len(sysinfo.GetPath("WinRoot")) + 13) = WinRoot & "\$NtUninstall") Then
 					rval = True
 				End If
 				
