@@ -64,7 +64,7 @@ Friend Class clsFrmUpdate
 
     Function GetUpdates() As Boolean
 
-        Dim FileName As String, FTPFilePath As String
+        Dim FileName As String
         Dim SizeDesc As String
         Dim FileReader As IO.StreamReader
         Dim MCHENewSize As Integer = 0

@@ -107,15 +107,11 @@ Module hdclean
 	Public Function ClearFolder(ByVal thisFolder As String) As Long
 		Dim actFolder As String
 		Dim actFile As String
-		Dim FileCount As Short
-		Dim CurFile As Double
 		
 		Try
 			' Changes the process working directory. A folder that does not exist throws here, and
 			' nothing is cleared.
 			Directory.SetCurrentDirectory(thisFolder)
-			FileCount = UBound(Directory.GetFiles(thisFolder))
-			CurFile = 0
 			For Each actFile In Directory.GetFiles(thisFolder)
 				Application.DoEvents()
 				MCHEForm.DefInstance.Refresh()
@@ -348,7 +344,7 @@ Module hdclean
 					drvtype = objDisk("DriveType").ToString()
 					' DriveType 3 is a local disk in Win32_LogicalDisk, so removable, network and
 					' optical drives are skipped.
-					If CStr(drvtype) = "3" Then
+					If drvtype = "3" Then
 						Call checkfolder(strDrive & "\")
 					End If
 				Next strDrive
@@ -368,7 +364,6 @@ Module hdclean
 	''' walk at that level only, and the caller's loop moves on to the next sibling.
 	''' </summary>
 	Public Function checkfolder(ByRef strPath As String)
-		Dim ignore As String
 		Dim strFolder As String
 		Dim FolderSize As Long
 		
@@ -402,7 +397,6 @@ Module hdclean
 					Exit Function
 				End If
 			Next strFolder
-			ignore = Nothing
 			strFolder = Nothing
 		Catch ex As Exception
 			Call ShowException(ex.Message, "checkfolder")

@@ -1,5 +1,3 @@
-Imports System.Xml.XPath
-
 Public Class MCHEUpdate
 
     Private Declare Function ExitProcess Lib "kernel32" (ByVal ExitCode As Integer) As Integer
@@ -15,14 +13,13 @@ Public Class MCHEUpdate
 
     Private Sub MCHEUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Visible = True
-        Dim i As Integer = 0
         Dim obj As Object
 
         Try
             ' Running copies are ended so mche.exe is not locked while it is overwritten. Query
             ' failures are ignored.
             For Each obj In GetObject("winmgmts:").ExecQuery("select * from Win32_Process")
-                If LCase(obj.name) = LCase("mche.exe") Then
+                If LCase(obj.name) = "mche.exe" Then
                     obj.Terminate()
                 End If
             Next
