@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's jobs, each through the handlers the form joins to its controls.
+''' The main window, each action through the handlers the form joins to its controls.
 ''' </summary>
 Public Class MainWindowTests
     Inherits ProgramTest

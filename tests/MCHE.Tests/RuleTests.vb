@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rules the jobs rest on that no job test takes.
+''' The rules under the windows: folders, progress, the trial count, the registry and deletions.
 ''' </summary>
 Public Class RuleTests
     Inherits ProgramTest
